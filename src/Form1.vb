@@ -1,0 +1,265 @@
+Public Class Form1
+    Dim g As Graphics                  '宣告畫布變數
+    Dim pt, cpt As Point
+    Dim pen As Pen = New Pen(Color.Blue)
+    Dim brush As SolidBrush = New SolidBrush(Color.Black)
+
+    Dim x, z, i, j As Integer
+    Dim vlines As Integer = 9
+    Dim hlines As Integer = 4
+    Dim vlines1 As Integer = vlines + 1
+    Dim hlines1 As Integer = hlines + 1
+    Dim dot As Integer = 8
+
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Drawing through g is not retained, so anything that makes PictureBox1 repaint erases it
+        ' until a button is pressed again.
+        g = PictureBox1.CreateGraphics()
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        g.Clear(SystemColors.Control)
+
+        Dim h, d, T, phase, rad, w As Double
+        Dim x1, y1, x2, y2, z1, z2 As Integer
+        Dim bx, bz As Double
+
+        ' Blank or non-numeric text makes Double.Parse throw, and that includes the single space
+        ' Button6 leaves behind.
+        d = Double.Parse(Depth.Text)            '輸入波浪特性
+        T = Double.Parse(Period.Text)
+        h = Double.Parse(Hheight.Text)
+
+        phase = Double.Parse(Eps.Text)          '相位角輸入
+        phase = (phase * Math.PI) / 180.0       '弧度化
+
+        w = (2 * Math.PI) / T                   '角頻率w
+
+        ' The phase becomes a time offset t = phase / w, passed to GetZ and GetPos in the slot
+        ' where the animation passes its time. For example, T = 8 s and 90° give w = 0.785 and rad
+        ' = 2 s.
+        rad = phase / w
+
+        Dim mwav As Dispersion = New Dispersion
+        mwav.SetParameter(d, T, h)                     '計算結果
+        Freq.Text = mwav.k.ToString("f3")
+        Length.Text = mwav.L.ToString("f3")
+        Velocity.Text = mwav.C.ToString("f3")
+        Group.Text = mwav.Cg.ToString("f3")
+        dL.Text = (d / mwav.L).ToString("f3")
+
+        Dim k = mwav.k
+        Dim L = mwav.L
+        Dim C = mwav.C
+        Dim Cg = mwav.Cg
+
+        Dim height As Integer = PictureBox1.Height - 20  '繪圖範圍
+        Dim width As Integer = PictureBox1.Width
+
+        ' VB "/" divides in floating point and the Integer assignment rounds. With the 241-pixel
+        ' box, height is 221, xgrid = 2*221/7 ≈ 63 (the still-water line), x0 = 636/10 ≈ 64, y0 =
+        ' 158 and ygrid = 158/5 ≈ 32.
+        Dim xgrid As Integer = 2 * (height / (hlines1 + 2))
+        Dim x0 As Integer = width / (vlines1 - 0)
+        Dim y0 As Integer = height - xgrid
+        Dim ygrid As Integer = y0 / (hlines1 - 0)
+
+        ' One wavelength spans 0.8 of the width, so the box shows 1.25 L, matching the axis
+        ' labels. bd is pixels per metre of depth, so d = 10 m gives 15.8.
+        Dim bL = L / (width * 0.8)
+        Dim bd = y0 / d
+        Dim br = bd
+
+        pen.Color = Color.LightGray
+        pen.Width = 1                                  '繪灰色格線(線長)
+
+        g.DrawLine(pen, 0, xgrid, width, xgrid)         '繪灰色格線(直)
+        For i = 0 To vlines
+            g.DrawLine(pen, i * x0, xgrid, i * x0, height)
+        Next
+
+        For i = 0 To hlines1                          '繪灰色格線(橫)
+            g.DrawLine(pen, 0, xgrid + i * ygrid, width, xgrid + i * ygrid)
+        Next
+
+        For x1 = 0 To width
+            pen.Color = Color.Blue
+            pen.Width = 2
+            x2 = x1 + 1
+            mwav.GetZ(rad, x1, bL, bd, T, k, h)
+            z1 = mwav.retZ
+            mwav.GetZ(rad, x2, bL, bd, T, k, h)
+            z2 = mwav.retZ
+            ' Screen y grows downward, so the elevation is subtracted from the still-water line.
+            y1 = xgrid - z1
+            y2 = xgrid - z2
+            g.DrawLine(pen, x1, y1, x2, y2)
+        Next
+
+        For i = 0 To hlines1
+            Dim z As Integer = xgrid + i * ygrid
+            ' Rows sit at depths 0, -0.2d, and so on down to -d, matching the left-hand labels.
+            bz = (-i * d) / hlines1
+            For j = 0 To vlines1
+                Dim x As Integer = j * x0
+                ' Columns step by L/8 (vlines - 1 = 8), which matches x0 in pixels, so j = 0 to 10
+                ' covers 0 to 1.25 L.
+                bx = (j * L) / (vlines - 1)
+
+                brush.Color = Color.Black
+                mwav.GetPos(rad, bx, bz)
+                pt = mwav.retPos
+                x1 = x - pt.X * br
+                z1 = z - pt.Y * br
+                g.FillEllipse(brush, x1, z1, dot, dot)
+
+                pen.Color = Color.Red
+                pen.Width = 2
+                mwav.GetVector(rad, bx, bz)
+                cpt = mwav.Vector
+                x2 = x + cpt.X * br
+                z2 = z + cpt.Y * br
+                g.DrawLine(pen, x1, z1, x2, z2)
+
+                pen.Color = Color.LightBlue
+                mwav.GetOvalTrace(bx, bz)
+                cpt = mwav.Cpt
+                ' The trace is drawn as a straight segment centred on the particle's rest point.
+                x2 = cpt.X * br
+                z2 = cpt.Y * br
+                Dim x_1 = x - x2
+                Dim z_1 = z - z2
+                Dim x_2 = x + x2
+                Dim z_2 = z + z2
+                g.DrawLine(pen, x_1, z_1, x_2, z_2)
+            Next
+        Next
+    End Sub
+
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
+        g.Clear(SystemColors.Control)
+
+        Freq.Text = " "
+        Length.Text = " "
+        Velocity.Text = " "
+        Group.Text = " "
+        Depth.Text = " "
+        Period.Text = " "
+        Hheight.Text = " "
+        dL.Text = " "
+    End Sub
+
+    ''' <summary>
+    ''' Nothing ends this loop. Await keeps the form responsive, and each further click starts
+    ''' another loop drawing on the same g. Eps is not read here, so the animation always starts at
+    ''' phase 0.
+    ''' </summary>
+    Private Async Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Dim h, d, T As Double
+        Dim x1, y1, x2, y2, z1, z2 As Integer
+        Dim bx, bz As Double
+
+        d = Double.Parse(Depth.Text)            '輸入波浪特性
+        T = Double.Parse(Period.Text)
+        h = Double.Parse(Hheight.Text)
+
+        Dim mwav As Dispersion = New Dispersion
+        mwav.SetParameter(d, T, h)                     '計算結果
+        Freq.Text = mwav.k.ToString("f3")
+        Length.Text = mwav.L.ToString("f3")
+        Velocity.Text = mwav.C.ToString("f3")
+        Group.Text = mwav.Cg.ToString("f3")
+        dL.Text = (d / mwav.L).ToString("f3")
+
+        Dim k = mwav.k
+        Dim L = mwav.L
+        Dim C = mwav.C
+        Dim Cg = mwav.Cg
+
+        Dim height As Integer = PictureBox1.Height - 20  '繪圖範圍
+        Dim width As Integer = PictureBox1.Width
+
+        Dim xgrid As Integer = 2 * (height / (hlines1 + 2))
+        Dim x0 As Integer = width / (vlines1 - 0)
+        Dim y0 As Integer = height - xgrid
+        Dim ygrid As Integer = y0 / (hlines1 - 0)
+
+        Dim phase, rad As Double
+        ' The time step is T/32, so 32 frames of 500 ms make one period take 16 s on screen.
+        rad = T / 32
+        phase = 0
+
+        Dim bL = L / (width * 0.8)
+        Dim bd = y0 / d
+        Dim br = bd
+
+        Do
+            pen.Color = Color.LightGray
+            pen.Width = 1                                  '繪灰色格線(線長)
+
+            g.DrawLine(pen, 0, xgrid, width, xgrid)         '繪灰色格線(直)
+            For i = 0 To vlines
+                g.DrawLine(pen, i * x0, xgrid, i * x0, height)
+            Next
+
+            For i = 0 To hlines1                          '繪灰色格線(橫)
+                g.DrawLine(pen, 0, xgrid + i * ygrid, width, xgrid + i * ygrid)
+            Next
+
+            For x1 = 0 To width
+                pen.Color = Color.Blue
+                pen.Width = 2
+                x2 = x1 + 1
+                mwav.GetZ(phase, x1, bL, bd, T, k, h)
+                z1 = mwav.retZ
+                mwav.GetZ(phase, x2, bL, bd, T, k, h)
+                z2 = mwav.retZ
+                y1 = xgrid - z1
+                y2 = xgrid - z2
+                g.DrawLine(pen, x1, y1, x2, y2)
+            Next
+
+            For i = 0 To hlines1
+                Dim z As Integer = xgrid + i * ygrid
+                bz = (-i * d) / hlines1
+                For j = 0 To vlines1
+                    Dim x As Integer = j * x0
+                    bx = (j * L) / (vlines - 1)
+
+                    brush.Color = Color.Black
+                    mwav.GetPos(phase, bx, bz)
+                    pt = mwav.retPos
+                    x1 = x - pt.X * br
+                    z1 = z - pt.Y * br
+                    g.FillEllipse(brush, x1, z1, dot, dot)
+
+                    pen.Color = Color.Red
+                    pen.Width = 2
+                    mwav.GetVector(phase, bx, bz)
+                    cpt = mwav.Vector
+                    x2 = x + cpt.X * br
+                    z2 = z + cpt.Y * br
+                    g.DrawLine(pen, x1, z1, x2, z2)
+
+                    pen.Color = Color.LightBlue
+                    mwav.GetOvalTrace(bx, bz)
+                    cpt = mwav.Cpt
+                    x2 = cpt.X * br
+                    z2 = cpt.Y * br
+                    Dim x_1 = x - x2
+                    Dim z_1 = z - z2
+                    Dim x_2 = x + x2
+                    Dim z_2 = z + z2
+                    g.DrawLine(pen, x_1, z_1, x_2, z_2)
+                Next
+            Next
+            Await Task.Delay(500)
+            ' Clearing after the delay keeps each frame visible for the full 500 ms.
+            g.Clear(SystemColors.Control)
+            phase = phase + rad
+            If phase = T Then
+                phase = 0
+            End If
+        Loop
+    End Sub
+End Class
