@@ -229,7 +229,7 @@ Partial Class Form1
         Button1.Location = New Point(486, 63)
         Button1.Margin = New Padding(2)
         Button1.Name = "Button1"
-        Button1.Size = New Size(95, 22)
+        Button1.Size = New Size(95, 27)
         Button1.TabIndex = 16
         Button1.Text = "波浪特性"
         Button1.UseVisualStyleBackColor = False
@@ -242,7 +242,7 @@ Partial Class Form1
         Button2.Location = New Point(486, 141)
         Button2.Margin = New Padding(2)
         Button2.Name = "Button2"
-        Button2.Size = New Size(95, 22)
+        Button2.Size = New Size(95, 27)
         Button2.TabIndex = 17
         Button2.Text = "波動顯示"
         Button2.UseVisualStyleBackColor = False
@@ -254,7 +254,7 @@ Partial Class Form1
         Button6.Location = New Point(486, 101)
         Button6.Margin = New Padding(2)
         Button6.Name = "Button6"
-        Button6.Size = New Size(95, 22)
+        Button6.Size = New Size(95, 27)
         Button6.TabIndex = 21
         Button6.Text = "重新輸入"
         Button6.UseVisualStyleBackColor = False
