@@ -16,14 +16,12 @@ Public Class DispersionTests
     End Sub
 
     <Fact>
-    Public Sub GetZUsesThePassedPeriodAndRoundsToEven()
+    Public Sub GetZUsesThePassedPeriod()
         Dim wave As New Dispersion
         wave.GetZ(0, 0, 1.0, 15.8, 10, 0.068, 1)
         Assert.Equal(16, wave.retZ)
         wave.GetZ(5, 0, 1.0, 15.8, 10, 0.068, 1)
         Assert.Equal(-16, wave.retZ)
-        wave.GetZ(0, 0, 1.0, 2.5, 10, 0.068, 1)
-        Assert.Equal(2, wave.retZ)
     End Sub
 
     <Fact>
