@@ -24,13 +24,13 @@ Public Class Form1
         Dim x1, y1, x2, y2, z1, z2 As Integer
         Dim bx, bz As Double
 
-        ' Blank or non-numeric text makes Double.Parse throw, and that includes the single space
-        ' Button6 leaves behind.
-        d = Double.Parse(Depth.Text)            '輸入波浪特性
-        T = Double.Parse(Period.Text)
-        h = Double.Parse(Hheight.Text)
-
-        phase = Double.Parse(Eps.Text)          '相位角輸入
+        ' Blank or non-numeric text, such as the single space Button6 leaves behind, gets a message
+        ' and no result.
+        If Not (Double.TryParse(Depth.Text, d) And Double.TryParse(Period.Text, T) And      '輸入波浪特性
+                Double.TryParse(Hheight.Text, h) And Double.TryParse(Eps.Text, phase)) Then '相位角輸入
+            MsgBox("請輸入數值")
+            Exit Sub
+        End If
         phase = (phase * Math.PI) / 180.0       '弧度化
 
         w = (2 * Math.PI) / T                   '角頻率w
@@ -159,9 +159,11 @@ Public Class Form1
         Dim x1, y1, x2, y2, z1, z2 As Integer
         Dim bx, bz As Double
 
-        d = Double.Parse(Depth.Text)            '輸入波浪特性
-        T = Double.Parse(Period.Text)
-        h = Double.Parse(Hheight.Text)
+        If Not (Double.TryParse(Depth.Text, d) And Double.TryParse(Period.Text, T) And      '輸入波浪特性
+                Double.TryParse(Hheight.Text, h)) Then
+            MsgBox("請輸入數值")
+            Exit Sub
+        End If
 
         Dim mwav As Dispersion = New Dispersion
         mwav.SetParameter(d, T, h)                     '計算結果

@@ -77,10 +77,25 @@ Public Class Form1Tests
         Assert.Equal(5, changes)
     End Sub
 
+    ' After Button6 each field holds a space: Button1 and Button2 each show a message, which the
+    ' timer closes, and leave the results blank.
     <Fact>
-    Public Sub Button1ThrowsOnBlankDepth()
-        Using form = ShowWith("", "1", "10")
-            Assert.Throws(Of FormatException)(Sub() form.Button1.PerformClick())
+    Public Sub ButtonsAskForNumbersAfterClear()
+        Using form = ShowWith("10", "1", "10"), closer As New Windows.Forms.Timer With {.Interval = 200}
+            Dim messages = 0
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.OfType(Of Form)().Where(Function(f) TypeOf f IsNot Form1 AndAlso f.Visible).ToList()
+                                            box.Close()
+                                            messages += 1
+                                        Next
+                                    End Sub
+            closer.Start()
+            form.Button6.PerformClick()
+            form.Button1.PerformClick()
+            form.Button2.PerformClick()
+            Application.DoEvents()
+            Assert.Equal(2, messages)
+            Assert.Equal("", form.Length.Text.Trim())
         End Using
     End Sub
 End Class
