@@ -10,6 +10,7 @@ Public Class Form1
     Dim vlines1 As Integer = vlines + 1
     Dim hlines1 As Integer = hlines + 1
     Dim dot As Integer = 8
+    Dim animation As Integer           ' Button2's current animation; another number ends it
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Drawing through g is not retained, so anything that makes PictureBox1 repaint erases it
@@ -137,6 +138,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
+        animation += 1
         g.Clear(SystemColors.Control)
 
         Freq.Text = " "
@@ -150,9 +152,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Nothing ends this loop. Await keeps the form responsive, and each further click starts
-    ''' another loop drawing on the same g. Eps is not read here, so the animation always starts at
-    ''' phase 0.
+    ''' Await keeps the form responsive. A further click ends this loop and starts another, and
+    ''' Button6 ends it. Eps is not read here, so the animation always starts at phase 0.
     ''' </summary>
     Private Async Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim h, d, T As Double
@@ -195,6 +196,8 @@ Public Class Form1
         Dim bd = y0 / d
         Dim br = bd
 
+        animation += 1
+        Dim mine As Integer = animation
         Do
             pen.Color = Color.LightGray
             pen.Width = 1                                  '繪灰色格線(線長)
@@ -262,6 +265,6 @@ Public Class Form1
             If phase = T Then
                 phase = 0
             End If
-        Loop
+        Loop While mine = animation
     End Sub
 End Class
