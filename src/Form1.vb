@@ -110,7 +110,7 @@ Public Class Form1
                 brush.Color = Color.Black
                 mwav.GetPos(rad, bx, bz)
                 pt = mwav.retPos
-                x1 = x - pt.X * br
+                x1 = x + pt.X * br
                 z1 = z - pt.Y * br
                 g.FillEllipse(brush, x1, z1, dot, dot)
 
@@ -118,8 +118,8 @@ Public Class Form1
                 pen.Width = 2
                 mwav.GetVector(rad, bx, bz)
                 cpt = mwav.Vector
-                x2 = x + cpt.X * br
-                z2 = z + cpt.Y * br
+                x2 = x1 + cpt.X * br
+                z2 = z1 - cpt.Y * br
                 g.DrawLine(pen, x1, z1, x2, z2)
 
                 pen.Color = Color.LightBlue
@@ -129,9 +129,9 @@ Public Class Form1
                 x2 = cpt.X * br
                 z2 = cpt.Y * br
                 Dim x_1 = x - x2
-                Dim z_1 = z - z2
+                Dim z_1 = z + z2
                 Dim x_2 = x + x2
-                Dim z_2 = z + z2
+                Dim z_2 = z - z2
                 g.DrawLine(pen, x_1, z_1, x_2, z_2)
             Next
         Next
@@ -234,7 +234,7 @@ Public Class Form1
                     brush.Color = Color.Black
                     mwav.GetPos(phase, bx, bz)
                     pt = mwav.retPos
-                    x1 = x - pt.X * br
+                    x1 = x + pt.X * br
                     z1 = z - pt.Y * br
                     g.FillEllipse(brush, x1, z1, dot, dot)
 
@@ -242,8 +242,8 @@ Public Class Form1
                     pen.Width = 2
                     mwav.GetVector(phase, bx, bz)
                     cpt = mwav.Vector
-                    x2 = x + cpt.X * br
-                    z2 = z + cpt.Y * br
+                    x2 = x1 + cpt.X * br
+                    z2 = z1 - cpt.Y * br
                     g.DrawLine(pen, x1, z1, x2, z2)
 
                     pen.Color = Color.LightBlue
@@ -252,9 +252,9 @@ Public Class Form1
                     x2 = cpt.X * br
                     z2 = cpt.Y * br
                     Dim x_1 = x - x2
-                    Dim z_1 = z - z2
+                    Dim z_1 = z + z2
                     Dim x_2 = x + x2
-                    Dim z_2 = z + z2
+                    Dim z_2 = z - z2
                     g.DrawLine(pen, x_1, z_1, x_2, z_2)
                 Next
             Next
