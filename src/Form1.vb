@@ -262,8 +262,8 @@ Public Class Form1
             ' Clearing after the delay keeps each frame visible for the full 500 ms.
             g.Clear(SystemColors.Control)
             phase = phase + rad
-            If phase = T Then
-                phase = 0
+            If phase >= T Then
+                phase = phase - T
             End If
         Loop While mine = animation
     End Sub
