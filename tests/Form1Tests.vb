@@ -72,7 +72,7 @@ Public Class Form1Tests
             End Using
             Thread.Sleep(50)
         Loop
-        ' The animation never ends, so the form stays open for it.
+        ' The loop runs until Button6 or another click ends it, so the form stays open for it.
         form.Hide()
         Assert.Equal(5, changes)
     End Sub
