@@ -24,9 +24,9 @@ Public Class Dispersion
     Public Sub Newton()
         '-- solve Disperion relation by Newton-Raphson method
         '--- 陽にKが求められないので、ニュートンラフソン法で近似計算する。
-        Dim Pi As Double = 2 * Math.PI
+        Dim TwoPi As Double = 2 * Math.PI
         ' Deep-water wavelength g·T²/(2π). For T = 10 s it is about 156 m.
-        Dim C0 As Double = 9.8 * T * T / Pi
+        Dim L0 As Double = 9.8 * T * T / TwoPi
         Dim y As Double, dx As Double, eps As Double
         dx = 10.0
         eps = 0.00001
@@ -40,7 +40,7 @@ Public Class Dispersion
 
         ' Deep-water kd. Newton solves y·tanh(y) = KdDep for y = kd. For d = 10 m and T = 10 s,
         ' KdDep ≈ 0.403 and y ≈ 0.68, so L ≈ 92 m. d and T must be positive.
-        KdDep = 2 * Math.PI * d / C0
+        KdDep = TwoPi * d / L0
         ' Above 100, tanh(y) is 1 to double precision, so the deep-water value is used as is.
         If KdDep > nn Then ' nn=100
             y = KdDep
@@ -68,14 +68,14 @@ Public Class Dispersion
                 g = y
             Loop
         End If
-        L = 2 * Math.PI * d / y ''波長
-        C = (Math.PI * 2) * d / T / y ''波速
+        L = TwoPi * d / y ''波長
+        C = TwoPi * d / T / y ''波速
 
         ' 群波速 group wave speed
-        Dim sinh2KdDep As Double
-        sinh2KdDep = Math.Sinh(2 * y)
+        Dim sinh2Kd As Double
+        sinh2Kd = Math.Sinh(2 * y)
         ' Cg runs from C/2 in deep water to C in shallow water.
-        Cg = (C / 2) * (1 + (2 * y / sinh2KdDep))
+        Cg = (C / 2) * (1 + (2 * y / sinh2Kd))
         k = y / d
     End Sub
     ''' <summary>
