@@ -103,11 +103,8 @@ Public Class Dispersion
         Dim sinhKd As Double = Math.Sinh(Kd)
         Dim px As Double = (-H * coshX / sinhKd) * Math.Sin(KX) * Math.Cos(f)
         Dim pz As Double = (H * sinhX / sinhKd) * Math.Cos(KX) * Math.Cos(f)
-        Dim ix As Integer = px
-        Dim iz As Integer = pz
-
-        retPos.X = ix
-        retPos.Y = iz
+        retPos.X = px
+        retPos.Y = pz
     End Sub
     ''' <summary>
     ''' This is the time derivative of the GetPos displacement. Velocity is zero when displacement
@@ -117,23 +114,15 @@ Public Class Dispersion
         Dim coshX As Double
         Dim sinhX As Double
         Dim sinhKd As Double
-        Dim coshKd As Double
         Dim f As Double = 2 * Math.PI / T
-        Dim Kd As Double = k * d
-        Dim KX As Double = k * x
         Dim FT As Double = f * time
         coshX = Math.Cosh(k * (z + d))
         sinhX = Math.Sinh(k * (z + d))
         sinhKd = Math.Sinh(k * d)
-        coshKd = Math.Cosh(k * d)
         Dim vx As Double = (H * f * coshX / sinhKd * Math.Sin(k * x)) * Math.Sin(FT)
         Dim vz As Double = (-H * f * sinhX / sinhKd * Math.Cos(k * x)) * Math.Sin(FT)
-        Dim ix As Integer
-        Dim iz As Integer
-        ix = vx
-        iz = vz
-        Vector.X = ix
-        Vector.Y = iz
+        Vector.X = vx
+        Vector.Y = vz
     End Sub
     ''' <summary>
     ''' Equals GetPos at time 0, the end point of each particle's straight back-and-forth path.
@@ -149,11 +138,7 @@ Public Class Dispersion
         sinhKd = Math.Sinh(Kd)
         Dim cx As Double = (-H * coshX / sinhKd * Math.Sin(k * x))
         Dim cz As Double = (H * sinhX / sinhKd * Math.Cos(k * x))
-        Dim ix As Integer
-        Dim iz As Integer
-        ix = cx
-        iz = cz
-        Cpt.X = ix
-        Cpt.Y = iz
+        Cpt.X = cx
+        Cpt.Y = cz
     End Sub
 End Class
