@@ -51,8 +51,6 @@ Public Class Form1
 
         Dim k = mwav.k
         Dim L = mwav.L
-        Dim C = mwav.C
-        Dim Cg = mwav.Cg
 
         Dim height As Integer = PictureBox1.Height - 20  '繪圖範圍
         Dim width As Integer = PictureBox1.Width
@@ -61,9 +59,9 @@ Public Class Form1
         ' box, height is 221, xgrid = 2*221/7 ≈ 63 (the still-water line), x0 = 636/10 ≈ 64, y0 =
         ' 158 and ygrid = 158/5 ≈ 32.
         Dim xgrid As Integer = 2 * (height / (hlines1 + 2))
-        Dim x0 As Integer = width / (vlines1 - 0)
+        Dim x0 As Integer = width / vlines1
         Dim y0 As Integer = height - xgrid
-        Dim ygrid As Integer = y0 / (hlines1 - 0)
+        Dim ygrid As Integer = y0 / hlines1
 
         ' One wavelength spans 0.8 of the width, so the box shows 1.25 L, matching the axis
         ' labels. bd is pixels per metre of depth, so d = 10 m gives 15.8.
@@ -176,16 +174,14 @@ Public Class Form1
 
         Dim k = mwav.k
         Dim L = mwav.L
-        Dim C = mwav.C
-        Dim Cg = mwav.Cg
 
         Dim height As Integer = PictureBox1.Height - 20  '繪圖範圍
         Dim width As Integer = PictureBox1.Width
 
         Dim xgrid As Integer = 2 * (height / (hlines1 + 2))
-        Dim x0 As Integer = width / (vlines1 - 0)
+        Dim x0 As Integer = width / vlines1
         Dim y0 As Integer = height - xgrid
-        Dim ygrid As Integer = y0 / (hlines1 - 0)
+        Dim ygrid As Integer = y0 / hlines1
 
         Dim phase, rad As Double
         ' The time step is T/32, so 32 frames of 500 ms make one period take 16 s on screen.
