@@ -21,7 +21,7 @@ Public Class Form1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         g.Clear(SystemColors.Control)
 
-        Dim h, d, T, phase, rad, w As Double
+        Dim h, d, T, phase, time, w As Double
         Dim x1, y1, x2, y2, z1, z2 As Integer
         Dim bx, bz As Double
 
@@ -36,10 +36,9 @@ Public Class Form1
 
         w = (2 * Math.PI) / T                   '角頻率w
 
-        ' The phase becomes a time offset t = phase / w, passed to GetZ and GetPos in the slot
-        ' where the animation passes its time. For example, T = 8 s and 90° give w = 0.785 and rad
-        ' = 2 s.
-        rad = phase / w
+        ' The phase becomes a time offset, passed to GetZ and GetPos where the animation passes its
+        ' time. For example, T = 8 s and 90° give w = 0.785 and time = 2 s.
+        time = phase / w
 
         Dim mwav As Dispersion = New Dispersion
         mwav.SetParameter(d, T, h)                     '計算結果
@@ -85,9 +84,9 @@ Public Class Form1
             pen.Color = Color.Blue
             pen.Width = 2
             x2 = x1 + 1
-            mwav.GetZ(rad, x1, bL, bd, T, k, h)
+            mwav.GetZ(time, x1, bL, bd, T, k, h)
             z1 = mwav.retZ
-            mwav.GetZ(rad, x2, bL, bd, T, k, h)
+            mwav.GetZ(time, x2, bL, bd, T, k, h)
             z2 = mwav.retZ
             ' Screen y grows downward, so the elevation is subtracted from the still-water line.
             y1 = xgrid - z1
@@ -106,7 +105,7 @@ Public Class Form1
                 bx = (j * L) / (vlines - 1)
 
                 brush.Color = Color.Black
-                mwav.GetPos(rad, bx, bz)
+                mwav.GetPos(time, bx, bz)
                 pt = mwav.retPos
                 x1 = x + pt.X * br
                 z1 = z - pt.Y * br
@@ -114,7 +113,7 @@ Public Class Form1
 
                 pen.Color = Color.Red
                 pen.Width = 2
-                mwav.GetVector(rad, bx, bz)
+                mwav.GetVector(time, bx, bz)
                 cpt = mwav.Vector
                 x2 = x1 + cpt.X * br
                 z2 = z1 - cpt.Y * br
@@ -183,10 +182,10 @@ Public Class Form1
         Dim y0 As Integer = height - xgrid
         Dim ygrid As Integer = y0 / hlines1
 
-        Dim phase, rad As Double
+        Dim time, timeStep As Double
         ' The time step is T/32, so 32 frames of 500 ms make one period take 16 s on screen.
-        rad = T / 32
-        phase = 0
+        timeStep = T / 32
+        time = 0
 
         Dim bL = L / (width * 0.8)
         Dim bd = y0 / d
@@ -211,9 +210,9 @@ Public Class Form1
                 pen.Color = Color.Blue
                 pen.Width = 2
                 x2 = x1 + 1
-                mwav.GetZ(phase, x1, bL, bd, T, k, h)
+                mwav.GetZ(time, x1, bL, bd, T, k, h)
                 z1 = mwav.retZ
-                mwav.GetZ(phase, x2, bL, bd, T, k, h)
+                mwav.GetZ(time, x2, bL, bd, T, k, h)
                 z2 = mwav.retZ
                 y1 = xgrid - z1
                 y2 = xgrid - z2
@@ -228,7 +227,7 @@ Public Class Form1
                     bx = (j * L) / (vlines - 1)
 
                     brush.Color = Color.Black
-                    mwav.GetPos(phase, bx, bz)
+                    mwav.GetPos(time, bx, bz)
                     pt = mwav.retPos
                     x1 = x + pt.X * br
                     z1 = z - pt.Y * br
@@ -236,7 +235,7 @@ Public Class Form1
 
                     pen.Color = Color.Red
                     pen.Width = 2
-                    mwav.GetVector(phase, bx, bz)
+                    mwav.GetVector(time, bx, bz)
                     cpt = mwav.Vector
                     x2 = x1 + cpt.X * br
                     z2 = z1 - cpt.Y * br
@@ -257,9 +256,9 @@ Public Class Form1
             Await Task.Delay(500)
             ' Clearing after the delay keeps each frame visible for the full 500 ms.
             g.Clear(SystemColors.Control)
-            phase = phase + rad
-            If phase >= T Then
-                phase = phase - T
+            time = time + timeStep
+            If time >= T Then
+                time = time - T
             End If
         Loop While mine = animation
     End Sub
