@@ -97,12 +97,12 @@ Public Class Dispersion
     Public Sub GetPos(ByVal time As Double, ByVal x As Double, ByVal z As Double)
         Dim KX As Double = k * x
         Dim Kd As Double = k * d
-        Dim f As Double = 2 * Math.PI / T * time
+        Dim FT As Double = 2 * Math.PI / T * time
         Dim coshX As Double = Math.Cosh(k * (z + d))
         Dim sinhX As Double = Math.Sinh(k * (z + d))
         Dim sinhKd As Double = Math.Sinh(Kd)
-        Dim px As Double = (-H * coshX / sinhKd) * Math.Sin(KX) * Math.Cos(f)
-        Dim pz As Double = (H * sinhX / sinhKd) * Math.Cos(KX) * Math.Cos(f)
+        Dim px As Double = (-H * coshX / sinhKd) * Math.Sin(KX) * Math.Cos(FT)
+        Dim pz As Double = (H * sinhX / sinhKd) * Math.Cos(KX) * Math.Cos(FT)
         retPos.X = px
         retPos.Y = pz
     End Sub
